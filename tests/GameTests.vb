@@ -44,6 +44,7 @@ Public Class GameTests
                     Threading.Thread.Sleep(500)
                     Dim xwininfo As New ProcessStartInfo("xwininfo", "-root -tree") With {
                         .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}
+                    xwininfo.EnvironmentVariables("LC_ALL") = "C.UTF-8" ' prints the title as it is
                     Using windows = Process.Start(xwininfo)
                         shown = windows.StandardOutput.ReadToEnd().Contains("""Välj högre eller lägre""")
                     End Using
