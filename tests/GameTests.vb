@@ -39,12 +39,12 @@ Public Class GameTests
     Public Sub ProgramStartsWithItsWindowAndKeepsRunning()
         Using program = Process.Start("mono", """" & GetType(Form1).Assembly.Location & """")
             Try
+                Dim xwininfo As New ProcessStartInfo("xwininfo", "-root -tree") With {
+                    .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}
+                xwininfo.EnvironmentVariables("LC_ALL") = "C.UTF-8" ' prints the title as it is
                 Dim shown = False
                 For i = 1 To 60
                     Threading.Thread.Sleep(500)
-                    Dim xwininfo As New ProcessStartInfo("xwininfo", "-root -tree") With {
-                        .UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8}
-                    xwininfo.EnvironmentVariables("LC_ALL") = "C.UTF-8" ' prints the title as it is
                     Using windows = Process.Start(xwininfo)
                         shown = windows.StandardOutput.ReadToEnd().Contains("""Välj högre eller lägre""")
                     End Using
